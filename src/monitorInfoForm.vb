@@ -22,7 +22,10 @@ Public Class monitorInfoForm
     End Sub
 
     Private Sub allVCPInfoBtn_Click(sender As Object, e As EventArgs) Handles allVCPInfoBtn.Click
-        ' Throws if the worker is still busy.
+        ' A click while a scan runs is ignored; each scan lists only what it finds.
+        If getallVCPInfoBW.IsBusy Then Return
+        tempList.Clear()
+        allVCPInfoLB.Items.Clear()
         getallVCPInfoBW.RunWorkerAsync()
         Form1.loadingPB.Visible = True
     End Sub

@@ -2,8 +2,10 @@ Public Class VcpScanTests
     ''' <summary>
     ''' Clicks "Retrieve all VCP info" and pumps messages until the scan hides Form1.loadingPB.
     ''' </summary>
-    Private Function Scan(form As Form1, info As monitorInfoForm) As String()
-        info.allVCPInfoBtn.PerformClick()
+    Private Function Scan(form As Form1, info As monitorInfoForm, Optional clicks As Integer = 1) As String()
+        For i = 1 To clicks
+            info.allVCPInfoBtn.PerformClick()
+        Next
         Assert.True(form.loadingPB.Visible)
         Dim deadline = Now.AddMinutes(3)
         Do While form.loadingPB.Visible AndAlso Now < deadline
@@ -19,5 +21,20 @@ Public Class VcpScanTests
         Dim form = StartForm1()
         Assert.Equal({"VCP 10 80", "VCP 12 40", "VCP D6 1"}, Scan(form, Choose(form, 1)))
         Assert.Equal(100, form.loadingPB.Value)
+    End Sub
+
+    <Fact>
+    Sub ClickDuringScanLeavesTheScanRunningOnce()
+        Dim form = StartForm1()
+        Assert.Equal({"VCP 10 50", "VCP D6 1"}, Scan(form, Choose(form, 0), 2))
+    End Sub
+
+    <Fact>
+    Sub SecondScanListsEachCodeOnceWithItsCurrentValue()
+        Dim form = StartForm1()
+        Dim info = Choose(form, 0)
+        Scan(form, info)
+        Monitor.runDDCUtil("setvcp 1 D6 4")
+        Assert.Equal({"VCP 10 50", "VCP D6 4"}, Scan(form, info))
     End Sub
 End Class
