@@ -5,14 +5,13 @@ Module Program
     ''' <summary>
     ''' Points Monitor.winStr at a fresh folder holding the seed data and, when withTool is set, a copy of the stand-in.
     ''' </summary>
-    Function FreshTool(withTool As Boolean) As String
+    Sub FreshTool(withTool As Boolean)
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(folder)
         IO.File.Copy("displays.txt", IO.Path.Combine(folder, "displays.txt"))
         Monitor.winStr = IO.Path.Combine(folder, "winddcutil.exe")
         If withTool Then IO.File.Copy("winddcutil.exe", Monitor.winStr)
-        Return folder
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Opens a new main window on a fresh stand-in, as the program starts.
