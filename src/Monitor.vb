@@ -14,9 +14,9 @@ Public Class Monitor
         If Not My.Computer.FileSystem.DirectoryExists("C:\\MonitorConfig") Then
             My.Computer.FileSystem.CreateDirectory("C:\\MonitorConfig")
         End If
-        ' The bundled tool is written out only when missing, so an existing file at this path is
-        ' run as is.
-        If Not My.Computer.FileSystem.FileExists((winStr)) Then
+        ' The bundled tool is written out when missing or when the file at this path differs from it,
+        ' so only the bundled tool is run.
+        If Not My.Computer.FileSystem.FileExists((winStr)) OrElse Not IO.File.ReadAllBytes(winStr).SequenceEqual(My.Resources.winddcutil) Then
             IO.File.WriteAllBytes(IO.Path.Combine(winStr), My.Resources.winddcutil)
         End If
         Dim psi As New System.Diagnostics.ProcessStartInfo(winStr, arguments)
@@ -31,6 +31,7 @@ Public Class Monitor
         Using reader As System.IO.StreamReader = p.StandardOutput
             result = reader.ReadToEnd()
         End Using
+        p.Dispose()
         Return result
     End Function
 

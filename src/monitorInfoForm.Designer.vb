@@ -60,7 +60,7 @@ Partial Class monitorInfoForm
         brightnessTB.BackColor = Color.FromArgb(CByte(45), CByte(45), CByte(45))
         brightnessTB.Location = New Point(764, 42)
         brightnessTB.Margin = New Padding(4)
-        brightnessTB.Maximum = 99
+        brightnessTB.Maximum = 100
         brightnessTB.Name = "brightnessTB"
         brightnessTB.Orientation = Orientation.Vertical
         brightnessTB.Size = New Size(45, 350)
@@ -74,7 +74,7 @@ Partial Class monitorInfoForm
         brightnessUD.Font = New Font("Consolas", 12F, FontStyle.Regular, GraphicsUnit.Point)
         brightnessUD.ForeColor = Color.White
         brightnessUD.Location = New Point(764, 399)
-        brightnessUD.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
+        brightnessUD.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
         brightnessUD.Name = "brightnessUD"
         brightnessUD.Size = New Size(45, 22)
         brightnessUD.TabIndex = 5

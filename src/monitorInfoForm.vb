@@ -16,7 +16,7 @@ Public Class monitorInfoForm
         ' unchanged value raises no ValueChanged.
         brightnessUD.Value = value
         brightnessTB.Value = value
-        ' Maps 0–99 to a gray level; e.g. 50 × 2.55 = 127.5, which converts to 128.
+        ' Maps 0–100 to a gray level; e.g. 50 × 2.55 = 127.5, which converts to 128.
         brightnessP.BackColor = Color.FromArgb(255, value * 2.55, value * 2.55, value * 2.55)
         mon.setBrightness(value)
     End Sub

@@ -19,6 +19,12 @@ Public Class JobTests
         Assert.NotSame(first, second)
         Assert.Equal("#2", second.monitorNumberL.Text)
         Assert.Equal(80, second.brightnessTB.Value)
+
+        ' A display at brightness 100, which setBrightness accepts, still shows its form at 100.
+        form.monitors(0).setBrightness(100)
+        Dim full = Choose(form, 0)
+        Assert.Equal(100, full.brightnessTB.Value)
+        Assert.Equal(100D, full.brightnessUD.Value)
     End Sub
 
     <Fact>
@@ -48,8 +54,13 @@ Public Class JobTests
     <Fact>
     Sub RunDDCUtilWritesTheBundledToolWhereNoneIsAndRunsIt()
         FreshTool(False)
-        Assert.Equal("1 Office Monitor", Monitor.runDDCUtil("detect").Split({vbLf}, StringSplitOptions.None)(0).Trim())
+        Dim firstLine = Function() Monitor.runDDCUtil("detect").Split({vbLf}, StringSplitOptions.None)(0).Trim()
+        Assert.Equal("1 Office Monitor", firstLine())
         Assert.True(IO.File.Exists(Monitor.winStr))
+
+        ' A file at the path that is not the bundled tool is replaced by it before it runs.
+        IO.File.WriteAllText(Monitor.winStr, "not the bundled tool")
+        Assert.Equal("1 Office Monitor", firstLine())
     End Sub
 
     <Fact>
