@@ -24,16 +24,10 @@ Public Class VcpScanTests
     End Sub
 
     <Fact>
-    Sub ClickDuringScanLeavesTheScanRunningOnce()
-        Dim form = StartForm1()
-        Assert.Equal({"VCP 10 50", "VCP D6 1"}, Scan(form, Choose(form, 0), 2))
-    End Sub
-
-    <Fact>
-    Sub SecondScanListsEachCodeOnceWithItsCurrentValue()
+    Sub ClickDuringScanIsIgnoredAndASecondScanListsEachCodeOnce()
         Dim form = StartForm1()
         Dim info = Choose(form, 0)
-        Scan(form, info)
+        Assert.Equal({"VCP 10 50", "VCP D6 1"}, Scan(form, info, 2))
         Monitor.runDDCUtil("setvcp 1 D6 4")
         Assert.Equal({"VCP 10 50", "VCP D6 4"}, Scan(form, info))
     End Sub
