@@ -16,8 +16,8 @@ Public Class Monitor
         End If
         ' The bundled tool is written out when missing or when the file at this path differs from it,
         ' so only the bundled tool is run.
-        If Not My.Computer.FileSystem.FileExists((winStr)) OrElse Not IO.File.ReadAllBytes(winStr).SequenceEqual(My.Resources.winddcutil) Then
-            IO.File.WriteAllBytes(IO.Path.Combine(winStr), My.Resources.winddcutil)
+        If Not My.Computer.FileSystem.FileExists(winStr) OrElse Not IO.File.ReadAllBytes(winStr).SequenceEqual(My.Resources.winddcutil) Then
+            IO.File.WriteAllBytes(winStr, My.Resources.winddcutil)
         End If
         Dim psi As New System.Diagnostics.ProcessStartInfo(winStr, arguments)
         psi.UseShellExecute = False
