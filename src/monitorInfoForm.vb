@@ -5,7 +5,7 @@ Public Class monitorInfoForm
         Me.InitializeComponent()
         mon = parent
     End Sub
-    Private Sub brightud_ValueChanged(sender As Object, e As EventArgs) Handles brightnessTB.ValueChanged, brightnessUD.ValueChanged
+    Private Sub brightness_ValueChanged(sender As Object, e As EventArgs) Handles brightnessTB.ValueChanged, brightnessUD.ValueChanged
         Dim value As Integer = 0
         If sender.Equals(brightnessUD) Then
             value = Convert.ToInt32(brightnessUD.Value)
