@@ -5,7 +5,8 @@ Public Class Form1
         ' detect prints one line "<number> <name>" for each display.
         For Each line As String In Monitor.runDDCUtil("detect").Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim parts = line.Split({" "c}, 2)
-            Dim mon As New Monitor(parts(0), parts(1), Monitor.runDDCUtil("getvcp " & parts(0) & " 10") <> "")
+            Dim mon As New Monitor(parts(0), parts(1), False)
+            mon.ddcCompatible = mon.getBrightness() <> ""
             monitors.Add(mon)
             monitorLB.Items.Add(mon.number & " " & mon.name)
         Next
